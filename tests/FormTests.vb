@@ -22,6 +22,14 @@ Public Class FormTests
         Return form
     End Function
 
+    ''' <summary>Two softwares saved, and the second chosen.</summary>
+    Private Shared Function StartWithTwoSoftwares() As frmPadSubmitter
+        Dim form As frmPadSubmitter = StartWithSoftware()
+        Save(form, "App Two", "http://my.example/two.xml", "two@my.example")
+        form.dtgSoftwares.CurrentCell = form.dtgSoftwares(1, 1)
+        Return form
+    End Function
+
     Private Shared Sub ShowAd(form As frmPadSubmitter, pick As Integer)
         Field("Ran").SetValue(form, New FixedRandom(pick))
         GetType(frmPadSubmitter).GetMethod("HatzegAds", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, Nothing)
@@ -95,9 +103,7 @@ Public Class FormTests
     <Fact>
     Public Sub Update_ChangesTheChosenSoftwareAfterTheChecks()
         Run(Sub()
-                Using form = StartWithSoftware()
-                    Save(form, "App Two", "http://my.example/two.xml", "two@my.example")
-                    form.dtgSoftwares.CurrentCell = form.dtgSoftwares(1, 1)
+                Using form = StartWithTwoSoftwares()
                     form.txtSoftName.Text = "App Two v2"
                     form.txtEmail.Text = ""
                     Assert.Equal("Error: User Email is Missing" & vbLf, Answer(AddressOf form.btnUpdate.PerformClick))
@@ -113,9 +119,7 @@ Public Class FormTests
     <Fact>
     Public Sub Delete_RemovesTheSoftwareAndItsSubmissions()
         Run(Sub()
-                Using form = StartWithSoftware()
-                    Save(form, "App Two", "http://my.example/two.xml", "two@my.example")
-                    form.dtgSoftwares.CurrentCell = form.dtgSoftwares(1, 1)
+                Using form = StartWithTwoSoftwares()
                     form.dtgSoftwares.CurrentCell = form.dtgSoftwares(1, 0)
                     Assert.Equal(3, Count("SELECT * FROM tblSubmit WHERE SoftId = 1"))
                     Assert.Equal("Deleted: Software has been deleted" & vbLf, Answer(AddressOf form.btnDelete.PerformClick))

@@ -25,7 +25,7 @@ namespace Mono.WebKit
 			try {
 				using (var client = new WebClient ())
 					client.DownloadData (url);
-			} catch (WebException) {
+			} catch (System.Exception) {
 			}
 			LoadFinished?.Invoke (this, new LoadFinishedEventArgs (url));
 		}
