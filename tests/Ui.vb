@@ -21,6 +21,7 @@ Public Module Host
         Environment.SetEnvironmentVariable("BROWSER", browser)
         Console.SetOut(TextWriter.Synchronized(Requests))
         WebServer.Server.Start(Port, Path.Combine(Folder, "www"))
+        WaitForDisplay()
         Dim thread As New Thread(Sub()
                                      For Each job As Action In Work.GetConsumingEnumerable()
                                          job()
@@ -29,6 +30,21 @@ Public Module Host
         thread.SetApartmentState(ApartmentState.STA)
         thread.Start()
     End Sub
+
+    ''' <summary>
+    ''' Mono's WinForms tries the X display once a process, so the tests wait until the X server takes a
+    ''' client, and keep that client so that the server does not reset between them.
+    ''' </summary>
+    Private Sub WaitForDisplay()
+        Dim waited As Integer = 0
+        While XOpenDisplay(IntPtr.Zero) = IntPtr.Zero
+            If waited >= 60000 Then Throw New InvalidOperationException("no X server takes a client at DISPLAY=" & Environment.GetEnvironmentVariable("DISPLAY"))
+            Thread.Sleep(250)
+            waited += 250
+        End While
+    End Sub
+
+    Private Declare Function XOpenDisplay Lib "libX11" (name As IntPtr) As IntPtr
 
     ''' <summary>Runs a test's steps on the UI thread.</summary>
     Public Sub Run(steps As Action)
