@@ -88,9 +88,7 @@ Public Class FormTests
     <Fact>
     Public Sub ChooseSoftware_ShowsItsDetailsAndASubmissionPerWebsite()
         Run(Sub()
-                Using form = StartWithSoftware()
-                    Save(form, "App Two", "http://my.example/two.xml", "two@my.example")
-                    form.dtgSoftwares.CurrentCell = form.dtgSoftwares(1, 1)
+                Using form = StartWithTwoSoftwares()
                     Assert.Equal("App Two", form.txtSoftName.Text)
                     Assert.Equal("http://my.example/two.xml", form.txtPadLocationUrl.Text)
                     Assert.Equal("two@my.example", form.txtEmail.Text)
