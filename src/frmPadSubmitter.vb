@@ -177,14 +177,18 @@ Public Class frmPadSubmitter
         'Load Websites
 
         lstWebsiteUpdated.Items.Clear()
-        Dim reqWB As HttpWebRequest = WebRequest.Create(WebsiteFileImportedMatase)
-        Dim responseWB As Net.HttpWebResponse = reqWB.GetResponse
-        Using sr As New StreamReader(responseWB.GetResponseStream)
-            While (sr.Peek >= 0)
-                lineWB = sr.ReadLine
-                lstWebsiteUpdated.Items.Add(lineWB)
-            End While
-        End Using
+        Try
+            Dim reqWB As HttpWebRequest = WebRequest.Create(WebsiteFileImportedMatase)
+            Dim responseWB As Net.HttpWebResponse = reqWB.GetResponse
+            Using sr As New StreamReader(responseWB.GetResponseStream)
+                While (sr.Peek >= 0)
+                    lineWB = sr.ReadLine
+                    lstWebsiteUpdated.Items.Add(lineWB)
+                End While
+            End Using
+        Catch ex As Exception
+
+        End Try
         Dim i As Integer
         'To find which websites not in database
         i = 0
@@ -450,6 +454,10 @@ Public Class frmPadSubmitter
         sqlWA = "SELECT * FROM tblSoftwares WHERE SoftId = " & SoftIdChoose
         daWA = New OleDbDataAdapter(sqlWA, con)
         daWA.Fill(dsWA, "SoftwareIdkun")
+        If dsWA.Tables("SoftwareIdkun").Rows.Count = 0 Then
+            MsgBox("Software is Missing", MsgBoxStyle.Critical, "Error")
+            Exit Sub
+        End If
         Dim cmdABY As New OleDbCommandBuilder(daWA)
 
         dsWA.Tables("SoftwareIdkun").Rows(0).Item("SoftName") = txtSoftName.Text
@@ -527,7 +535,7 @@ Public Class frmPadSubmitter
 
     Private Sub btnOpenWebsite_Click(sender As Object, e As EventArgs) Handles btnOpenWebsite.Click
         Me.Cursor = Cursors.WaitCursor
-        If txtNewWebsite.Text Is Nothing Then
+        If String.IsNullOrEmpty(txtNewWebsite.Text) Then
             MsgBox("No Link url", MsgBoxStyle.Critical, "Error")
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -628,6 +636,11 @@ Public Class frmPadSubmitter
         daWA = New OleDbDataAdapter(sqlWA, con)
         daWA.Fill(dsWA, "AddNewSubmit")
         MaxRowsWA = dsWA.Tables("AddNewSubmit").Rows.Count
+        If MaxRowsWA = 0 Then
+            con.Close()
+            MsgBox("Website is Missing", MsgBoxStyle.Critical, "Error")
+            Exit Sub
+        End If
         Dim cmdABY As New OleDbCommandBuilder(daWA)
 
         dsWA.Tables("AddNewSubmit").Rows(0).Item("Login") = txtLogin.Text

@@ -53,6 +53,16 @@ Public Class FormTests
                     Assert.Equal(7, form.lstAdsInSoftware.Items.Count)
                     Assert.True(form.btnWebsiteUpdate.Enabled)
                 End Using
+                Dim online As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+                Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:1/")
+                Try
+                    Using form = Start()
+                        Assert.Equal({"None"}, form.lstAdsInSoftware.Items.Cast(Of String)())
+                        Assert.Equal(Data.ConnectionState.Closed, CType(Field("con").GetValue(form), OleDbConnection).State)
+                    End Using
+                Finally
+                    Net.WebRequest.DefaultWebProxy = online
+                End Try
             End Sub)
     End Sub
 
@@ -101,6 +111,12 @@ Public Class FormTests
     <Fact>
     Public Sub Update_ChangesTheChosenSoftwareAfterTheChecks()
         Run(Sub()
+                Using form = Start()
+                    form.txtSoftName.Text = "App One"
+                    form.txtPadLocationUrl.Text = "http://my.example/one.xml"
+                    form.txtEmail.Text = "one@my.example"
+                    Assert.Equal("Error: Software is Missing" & vbLf, Answer(AddressOf form.btnUpdate.PerformClick))
+                End Using
                 Using form = StartWithTwoSoftwares()
                     form.txtSoftName.Text = "App Two v2"
                     form.txtEmail.Text = ""
@@ -162,6 +178,10 @@ Public Class FormTests
     <Fact>
     Public Sub UpdateWebsiteDetails_KeepsTheLoginAfterTheCheck()
         Run(Sub()
+                Using form = Start()
+                    form.txtNewWebsite.Text = SubmitSite
+                    Assert.Equal("Error: Website is Missing" & vbLf, Answer(AddressOf form.btnAddWebSite.PerformClick))
+                End Using
                 Using form = StartWithSoftware()
                     form.dtgSubmitWebsites.CurrentCell = form.dtgSubmitWebsites(2, 2)
                     form.txtLogin.Text = "me / secret"
