@@ -80,7 +80,6 @@ Public Class frmPadSubmitter
         str += "http://best.padsoftware.example/padsubmitter" & vbCrLf
         str += "info@padsoftware.example" & vbCrLf
 
-        str = If(str Is Nothing, "", str)
         MsgBox(str, MsgBoxStyle.Information, "Exit")
         End
     End Sub
@@ -132,9 +131,7 @@ Public Class frmPadSubmitter
         lstWebsiteUpdated.Size = New Point(1, 1)
         wbrContact.Size = New Point(1, 1)
 
-        Dim ApplicationVersionNo As String
-        ApplicationVersionNo = Application.ProductVersion
-        lblCurrentVersion.Text = ApplicationVersionNo
+        lblCurrentVersion.Text = Application.ProductVersion
 
         Peilut += "*****************************" & vbCrLf
         Peilut += "Software Start at: " & Now & vbCrLf
@@ -150,13 +147,12 @@ Public Class frmPadSubmitter
 
     Private Sub LoadAdsInSoftware()
         Dim line As String
-        Dim AdsFileImportedMatase As String = AdsFileImported
 
         'Load Ads
         line = "None"
         lstAdsInSoftware.Items.Add(line)
         Try
-            Dim reqABY As HttpWebRequest = WebRequest.Create(AdsFileImportedMatase)
+            Dim reqABY As HttpWebRequest = WebRequest.Create(AdsFileImported)
             Dim responseABY As Net.HttpWebResponse = reqABY.GetResponse
             Using sr As New StreamReader(responseABY.GetResponseStream)
                 While (sr.Peek >= 0)
@@ -191,7 +187,6 @@ Public Class frmPadSubmitter
         End Try
         Dim i As Integer
         'To find which websites not in database
-        i = 0
         For i = 0 To lstWebsiteUpdated.Items.Count - 1
 
             'Check if Website Exist in tblWebSites()
@@ -293,8 +288,6 @@ Public Class frmPadSubmitter
 
         Dim i, WebIdChoose As Integer
 
-        i = 0
-        WebIdChoose = 0
         'Bring all websites 
         dsBD.Clear()
         sqlBD = "SELECT WebId FROM tblWebSites"
@@ -303,7 +296,6 @@ Public Class frmPadSubmitter
         MaxRowsBD = dsBD.Tables("WebsitesList").Rows.Count
 
         'To find which websites not in database
-        i = 0
         For i = 0 To MaxRowsBD - 1
 
             WebIdChoose = CInt(dsBD.Tables("WebsitesList").Rows(i).Item("WebId"))
@@ -373,9 +365,8 @@ Public Class frmPadSubmitter
     End Sub
 
     Private Sub dtgSoftwares_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles dtgSoftwares.CellEnter
-        Dim MyIndex As Integer, SoftIdBiraar As Integer
+        Dim MyIndex As Integer
         MyIndex = dtgSoftwares.CurrentRow.Index
-        SoftIdBiraar = 0
         SoftIdChoose = CInt(dtgSoftwares.Item(0, MyIndex).Value.ToString)
 
         HatzegSoftwareDetails()
@@ -497,10 +488,9 @@ Public Class frmPadSubmitter
         con.Close()
     End Sub
     Private Sub dtgSubmitWebsites_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles dtgSubmitWebsites.CellEnter
-        Dim MyIndex As Integer, WebIdBiraar As Integer
+        Dim MyIndex As Integer
 
         MyIndex = dtgSubmitWebsites.CurrentRow.Index
-        WebIdBiraar = 0
         WebIdChoose = CInt(dtgSubmitWebsites.Item(0, MyIndex).Value.ToString)
         SubmitIdChoose = CInt(dtgSubmitWebsites.Item(1, MyIndex).Value.ToString)
         HatzegWebsiteDetails()
