@@ -127,9 +127,9 @@ Public Class frmPadSubmitter
         con.ConnectionString = DbProvider + DbSource
         con.Open()
 
-        lstAdsInSoftware.Size = New Point(1, 1)
-        lstWebsiteUpdated.Size = New Point(1, 1)
-        wbrContact.Size = New Point(1, 1)
+        lstAdsInSoftware.Size = New Size(1, 1)
+        lstWebsiteUpdated.Size = New Size(1, 1)
+        wbrContact.Size = New Size(1, 1)
 
         lblCurrentVersion.Text = Application.ProductVersion
 
