@@ -169,12 +169,12 @@ Public Class frmPadSubmitter
     End Sub
     Private Sub BdokWebsitesUpdate()
         Dim lineWB As String = ""
-        Dim WebsiteFileImportedMatase As String = "http://files.padsoftware.example/wp-content/uploads/padsubmitter/SubmitUrlList.txt"
+        Dim WebsiteFileImported As String = "http://files.padsoftware.example/wp-content/uploads/padsubmitter/SubmitUrlList.txt"
         'Load Websites
 
         lstWebsiteUpdated.Items.Clear()
         Try
-            Dim reqWB As HttpWebRequest = WebRequest.Create(WebsiteFileImportedMatase)
+            Dim reqWB As HttpWebRequest = WebRequest.Create(WebsiteFileImported)
             Dim responseWB As Net.HttpWebResponse = reqWB.GetResponse
             Using sr As New StreamReader(responseWB.GetResponseStream)
                 While (sr.Peek >= 0)
@@ -650,7 +650,7 @@ Public Class frmPadSubmitter
         If con.State = ConnectionState.Closed Then
             con.Open()
         End If
-        Dim i As Integer = 0, Strung As String = "", strungSibsat As Integer = 0
+        Dim i As Integer = 0, NewWebsites As String = "", NewWebsitesCount As Integer = 0
         lstWebsiteUpdated.Visible = True
 
         'To find which websites not in database
@@ -679,8 +679,8 @@ Public Class frmPadSubmitter
                 NewRecord2.Item("Login") = "None"
                 dsWA.Tables("AddNewSubmitFromLst").Rows.Add(NewRecord2)
                 daWA.Update(dsWA, "AddNewSubmitFromLst")
-                strungSibsat += 1
-                Strung += lstWebsiteUpdated.Items(i).ToString & vbCrLf
+                NewWebsitesCount += 1
+                NewWebsites += lstWebsiteUpdated.Items(i).ToString & vbCrLf
 
             End If
 
@@ -689,9 +689,9 @@ Public Class frmPadSubmitter
         lstWebsiteUpdated.Visible = False
         Me.Cursor = Cursors.Default
         con.Close()
-        Strung = "New " & strungSibsat & " websites was added to database:" & vbCrLf & Strung
-        MsgBox(Strung, MsgBoxStyle.Information, "New Websites")
-        Peilut += "Update website database: " & Strung & vbCrLf
+        NewWebsites = "New " & NewWebsitesCount & " websites was added to database:" & vbCrLf & NewWebsites
+        MsgBox(NewWebsites, MsgBoxStyle.Information, "New Websites")
+        Peilut += "Update website database: " & NewWebsites & vbCrLf
         LoadSoftwares()
 
     End Sub
